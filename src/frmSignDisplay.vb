@@ -5,16 +5,16 @@ Public Class frmSignDisplay
     Private Sub frmSignDisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Height As Integer, Width As Integer
         Dim refWidth As Integer, refHeight As Integer, wantHeight As Integer
-        Height = (AxSigPlus1.Height)
-        Width = (AxSigPlus1.Width)
+        Height = AxSigPlus1.Height
+        Width = AxSigPlus1.Width
         refWidth = AxSigPlus1.TabletLogicalXSize
         refHeight = AxSigPlus1.TabletLogicalYSize
         ' E.g. a width of 264 on a 2000 by 600 logical tablet gives 79.
         wantHeight = (Width * refHeight) / refWidth
         If wantHeight > Height Then
             'if wantHeight is out of tablet logicle size, object will not display anything.
-            Height = (AxSigPlus1.Height)
-            Width = (AxSigPlus1.Width)
+            Height = AxSigPlus1.Height
+            Width = AxSigPlus1.Width
             refWidth = AxSigPlus1.TabletLogicalXSize
             refHeight = AxSigPlus1.TabletLogicalYSize
             wantHeight = (Width * refHeight) / refWidth
@@ -22,10 +22,10 @@ Public Class frmSignDisplay
             ' fixed offsets.
             AxSigPlus1.Height = wantHeight
             Me.Height = wantHeight + 125
-            cmdBack.Top = (AxSigPlus1.Top + (wantHeight)) + 52
-            cmdLoadSig.Top = (AxSigPlus1.Top + (wantHeight)) + 52
-            lblEncCom.Top = (AxSigPlus1.Top + (wantHeight)) + 12
-            lblEncData.Top = (AxSigPlus1.Top + (wantHeight)) + 32
+            cmdBack.Top = AxSigPlus1.Top + wantHeight + 52
+            cmdLoadSig.Top = AxSigPlus1.Top + wantHeight + 52
+            lblEncCom.Top = AxSigPlus1.Top + wantHeight + 12
+            lblEncData.Top = AxSigPlus1.Top + wantHeight + 32
         End If
         lblEncCom.Text = "CompressionMode=" & intCompressionMode & ", EncryptionMode=" & intEncryptionMode
         lblEncData.Text = "Encryption Data:" & strEncData
