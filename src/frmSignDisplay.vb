@@ -3,21 +3,21 @@ Public Class frmSignDisplay
     ''' Fits the pad to the tablet's logical aspect ratio, then shows the stored settings.
     ''' </summary>
     Private Sub frmSignDisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Height As Integer, Width As Integer
+        Dim padHeight As Integer, padWidth As Integer
         Dim refWidth As Integer, refHeight As Integer, wantHeight As Integer
-        Height = AxSigPlus1.Height
-        Width = AxSigPlus1.Width
+        padHeight = AxSigPlus1.Height
+        padWidth = AxSigPlus1.Width
         refWidth = AxSigPlus1.TabletLogicalXSize
         refHeight = AxSigPlus1.TabletLogicalYSize
         ' E.g. a width of 264 on a 2000 by 600 logical tablet gives 79.
-        wantHeight = (Width * refHeight) / refWidth
-        If wantHeight > Height Then
+        wantHeight = (padWidth * refHeight) / refWidth
+        If wantHeight > padHeight Then
             'if wantHeight is out of tablet logicle size, object will not display anything.
-            Height = AxSigPlus1.Height
-            Width = AxSigPlus1.Width
+            padHeight = AxSigPlus1.Height
+            padWidth = AxSigPlus1.Width
             refWidth = AxSigPlus1.TabletLogicalXSize
             refHeight = AxSigPlus1.TabletLogicalYSize
-            wantHeight = (Width * refHeight) / refWidth
+            wantHeight = (padWidth * refHeight) / refWidth
             ' The pad grows to the wanted height; the form and the controls below move with it by
             ' fixed offsets.
             AxSigPlus1.Height = wantHeight
