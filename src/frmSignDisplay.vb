@@ -13,11 +13,6 @@ Public Class frmSignDisplay
         wantHeight = (padWidth * refHeight) / refWidth
         If wantHeight > padHeight Then
             'if wantHeight is out of tablet logicle size, object will not display anything.
-            padHeight = AxSigPlus1.Height
-            padWidth = AxSigPlus1.Width
-            refWidth = AxSigPlus1.TabletLogicalXSize
-            refHeight = AxSigPlus1.TabletLogicalYSize
-            wantHeight = (padWidth * refHeight) / refWidth
             ' The pad grows to the wanted height; the form and the controls below move with it by
             ' fixed offsets.
             AxSigPlus1.Height = wantHeight
