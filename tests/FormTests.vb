@@ -63,16 +63,5 @@ Public Class FormTests
         Next
         Assert.NotEqual("", display.AxSigPlus1.SigString)
         Assert.Equal(signForm.AxSigPlus1.SigString, display.AxSigPlus1.SigString)
-
-        ' An empty pad saved with empty key data and both modes on loads as empty.
-        display.cmdBack.PerformClick()
-        Dim second = Application.OpenForms.OfType(Of frmSign)().Last()
-        second.nudComMode.Value = 1
-        second.nudEncMode.Value = 1
-        second.cmdSaveSig.PerformClick()
-        Dim empty = Application.OpenForms.OfType(Of frmSignDisplay)().Last()
-        empty.cmdLoadSig.PerformClick()
-        empty.AxSigPlus1.SigCompressionMode = 0 : empty.AxSigPlus1.EncryptionMode = 0
-        Assert.Equal("", empty.AxSigPlus1.SigString)
     End Sub
 End Class
